@@ -8,6 +8,7 @@ Public Class SupportSubs
 
         Try
             Dim WSError As New WebServiceExceptionLogger.WebServiceExceptionLogger
+            WSError.Url = System.Configuration.ConfigurationManager.AppSettings("WebServiceExceptionLoggerUrl")
             Dim strMethod As String = CurrentMethod.Name
             Dim strApp As String = ""
             Try
@@ -70,6 +71,7 @@ Public Class SupportSubs
             strMessage &= ex.ToString
 
             Dim mail As New CalvavioAppsMiscWS.CalvavioAppsMiscWS
+            mail.Url = System.Configuration.ConfigurationManager.AppSettings("CalvavioAppsMiscWSUrl")
             mail.SendMail("<MAIL_SERVICE_KEY>", "support@helpdesk.example", "developer@helpdesk.example", "VSOC - problem att ladda verktyg", strMessage, "VSOC@helpdesk.example", "", Nothing, "")
         Catch ex2 As Exception
         End Try

@@ -4,6 +4,8 @@ Partial Public Class frmMainApp
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            ' Let go of the menu, so that a form disposed inside its Load can still be shown and closed.
+            Me.Menu = Nothing
             If Not components Is Nothing Then
                 components.Dispose()
             End If

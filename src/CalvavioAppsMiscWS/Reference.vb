@@ -628,4 +628,133 @@ Namespace CalvavioAppsMiscWS
         End Property
     End Class
     
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub TestSendMailCompletedEventHandler(ByVal sender As Object, ByVal e As TestSendMailCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SendMail_x56CompletedEventHandler(ByVal sender As Object, ByVal e As SendMail_x56CompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SendMailCompletedEventHandler(ByVal sender As Object, ByVal e As SendMailCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SendMailEx_x56CompletedEventHandler(ByVal sender As Object, ByVal e As SendMailEx_x56CompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SendMailExCompletedEventHandler(ByVal sender As Object, ByVal e As SendMailExCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetStreetsBeginningWithCompletedEventHandler(ByVal sender As Object, ByVal e As GetStreetsBeginningWithCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetPostAdressForZipCodeCompletedEventHandler(ByVal sender As Object, ByVal e As GetPostAdressForZipCodeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GetMunicipalityForZipCodeCompletedEventHandler(ByVal sender As Object, ByVal e As GetMunicipalityForZipCodeCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SendSMSBatchCompletedEventHandler(ByVal sender As Object, ByVal e As SendSMSBatchCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SendSMSIxderiaCompletedEventHandler(ByVal sender As Object, ByVal e As SendSMSIxderiaCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SendSMSCompletedEventHandler(ByVal sender As Object, ByVal e As SendSMSCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationByIdCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationByIdCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationsActiveCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationsActiveCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SMHI_IsCustomerUpdatedCompletedEventHandler(ByVal sender As Object, ByVal e As SMHI_IsCustomerUpdatedCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SMHI_SetCustomerUpdatedCompletedEventHandler(ByVal sender As Object, ByVal e As SMHI_SetCustomerUpdatedCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub SMHI_WeatherLocationNewByOldLocationIdCompletedEventHandler(ByVal sender As Object, ByVal e As SMHI_WeatherLocationNewByOldLocationIdCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationsBySubscriptionIdCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationsBySubscriptionIdCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationsAllCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationsAllCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationsByRegionAndCountryCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationsByRegionAndCountryCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationRegionsByCountryCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationRegionsByCountryCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationCountriesAllCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationCountriesAllCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherLocationAndMunicipalityBySubscriptionIdCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherLocationAndMunicipalityBySubscriptionIdCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherDataByLocationCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherDataByLocationCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub WeatherDataBySubscriptionCompletedEventHandler(ByVal sender As Object, ByVal e As WeatherDataBySubscriptionCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub GeoCodeToLonLatCompletedEventHandler(ByVal sender As Object, ByVal e As GeoCodeToLonLatCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.Serializable(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Partial Public Class MailAttachmentDS
+        Inherits System.Data.DataSet
+    End Class
+    
+    '''<remarks/>
+    <System.Serializable(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Partial Public Class WeatherLocationDS
+        Inherits System.Data.DataSet
+    End Class
+    
+    '''<remarks/>
+    <System.Serializable(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Partial Public Class WeatherLocationMunicipalityDS
+        Inherits System.Data.DataSet
+    End Class
+    
+    '''<remarks/>
+    <System.Serializable(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Partial Public Class WeatherDataDS
+        Inherits System.Data.DataSet
+    End Class
+    
 End Namespace

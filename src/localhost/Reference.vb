@@ -555,4 +555,25 @@ Namespace localhost
             End Get
         End Property
     End Class
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub UtilitiesCompletedEventHandler(ByVal sender As Object, ByVal e As UtilitiesCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub Utilities2CompletedEventHandler(ByVal sender As Object, ByVal e As Utilities2CompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub Utilities45CompletedEventHandler(ByVal sender As Object, ByVal e As Utilities45CompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub DBVersionsCompletedEventHandler(ByVal sender As Object, ByVal e As DBVersionsCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0")>  _
+    Public Delegate Sub DBVersions2CompletedEventHandler(ByVal sender As Object, ByVal e As DBVersions2CompletedEventArgs)
+    
 End Namespace
