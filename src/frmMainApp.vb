@@ -218,7 +218,7 @@ Public Class frmMainApp
                     Dim oreg As Microsoft.Win32.RegistryKey
                     oreg = Registry.LocalMachine.CreateSubKey("Software\Calvavio Fastighetssystem AB\Gardetia\debug")
                     oreg.SetValue("Exception message", ex.Message)
-                    oreg.SetValue("Exception source", ex.Source & "") 'Source är Nothing när undantaget kastas i Monos interna anrop
+                    oreg.SetValue("Exception source", ex.Source & "") 'Source kan vara Nothing, t.ex. under Mono när LoadFrom inte hittar filen
                     oreg.SetValue("Exception stack trace", ex.StackTrace)
 
                     SupportSubs.SendToCalvavio(ex, System.Reflection.MethodBase.GetCurrentMethod(), "Fel uppstod i loadWithoutGUI, ")

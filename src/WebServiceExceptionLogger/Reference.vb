@@ -1,14 +1,3 @@
-Option Strict Off
-Option Explicit On
-
-Imports System
-Imports System.ComponentModel
-Imports System.Data
-Imports System.Diagnostics
-Imports System.Web.Services
-Imports System.Web.Services.Protocols
-Imports System.Xml.Serialization
-
 Namespace WebServiceExceptionLogger
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.3752.0"),  _
