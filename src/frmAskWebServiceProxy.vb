@@ -10,7 +10,7 @@ Public Class frmAskWebServiceProxy
         InitializeComponent()
     End Sub
 
-    ' True när anropen går via en proxy och ingen proxyinloggning är sparad än.
+    ' True när anrop till en https-adress, som konsolens standardvärd, går via en proxy och ingen proxyinloggning är sparad än.
     Public ReadOnly Property ShowProxyDialog() As Boolean
         Get
             Dim defaultProxy As System.Net.IWebProxy = System.Net.WebRequest.DefaultWebProxy
