@@ -9,7 +9,7 @@ export MONO_IOMAP=all LANG=sv_SE.ISO-8859-1
 mono stubs/StandInServer/bin/Debug/net48/StandInServer.exe stubs/catalogue.xml stubs/run >>stubs/run/server.log 2>&1 &
 server=$!
 trap 'kill $server' EXIT
-until curl -skf -o /dev/null https://localhost/; do kill -0 $server; sleep 0.2; done
+until curl -skf --noproxy localhost -o /dev/null https://localhost/; do kill -0 $server; sleep 0.2; done
 if [ -n "${DISPLAY:-}" ]; then
     mono src/bin/Debug/net48/Consumer.exe /q:localhost "$@"
 else
