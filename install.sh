@@ -5,6 +5,6 @@ set -euo pipefail
 export DEBIAN_FRONTEND=noninteractive
 apt-get update
 apt-get install -y mono-complete xvfb xauth locales zip gcc openssl curl
-# Encoding.Default is Windows-1252 only under a Latin-1 locale, as on a Swedish Windows (CryptoUtils needs it).
+# start.sh runs the console under a Swedish Latin-1 locale, as on a Swedish Windows (Encoding.Default is then Windows-1252).
 grep -q '^sv_SE ISO-8859-1' /etc/locale.gen || echo 'sv_SE ISO-8859-1' >> /etc/locale.gen
 locale-gen

@@ -32,7 +32,7 @@ Public Class CryptoUtils
 
         CS.Write(BytesToEncrypt, 0, BytesToEncrypt.Length)
         CS.FlushFinalBlock()
-        StringToReturn = System.Text.Encoding.Default.GetString(MS.ToArray)
+        StringToReturn = System.Text.Encoding.GetEncoding(1252).GetString(MS.ToArray) 'Windows-1252 gives each byte a character of its own, whatever the default code page
         Return StringToReturn
     End Function
 
@@ -46,7 +46,7 @@ Public Class CryptoUtils
         MS = New System.IO.MemoryStream
         CS = New System.Security.Cryptography.CryptoStream(MS, ICT, System.Security.Cryptography.CryptoStreamMode.Write)
 
-        Dim BytesToDecrypt As Byte() = System.Text.Encoding.Default.GetBytes(StringToDecrypt)
+        Dim BytesToDecrypt As Byte() = System.Text.Encoding.GetEncoding(1252).GetBytes(StringToDecrypt)
         CS.Write(BytesToDecrypt, 0, BytesToDecrypt.Length)
         CS.FlushFinalBlock()
 
@@ -84,8 +84,11 @@ Public Class IsoStoreSettings
             Dim xtr As New XmlTextReader(Stream)
             xtr.DtdProcessing = DtdProcessing.Prohibit
 
-            m_XmlDocument.Load(xtr)
-            xtr.Close()
+            Try
+                m_XmlDocument.Load(xtr)
+            Finally
+                xtr.Close()
+            End Try
         Catch e As FileNotFoundException
             'Create settings file
             Dim Stream As New IsolatedStorageFileStream(m_strFile, FileMode.Create, FileAccess.ReadWrite)
@@ -96,8 +99,11 @@ Public Class IsoStoreSettings
             xtw.WriteStartElement("settings")
 
             xtw.WriteEndElement() 'end of settings
-            xtw.Flush()
-            xtw.Close()
+            Try
+                xtw.Flush()
+            Finally
+                xtw.Close()
+            End Try
 
             'Open After Create
             Stream = New IsolatedStorageFileStream(m_strFile, FileMode.Open, FileAccess.Read)
@@ -153,9 +159,12 @@ Public Class IsoStoreSettings
 
         xtw.Formatting = Formatting.Indented
         xtw.Indentation = 8
-        m_XmlDocument.Save(xtw)
-        xtw.Close()
-        Stream.Close()
+        Try
+            m_XmlDocument.Save(xtw)
+        Finally
+            xtw.Close()
+            Stream.Close()
+        End Try
     End Sub
     Public Sub RemoveAllSettings()
         Dim oSettingsNode As XmlNode

@@ -59,6 +59,8 @@ Public Class frmMainApp
             strLocation = infoStr(1)
             strUtilityName = lstUtils.SelectedItems(0).SubItems(2).Text
             strUtilityName = strUtilityName.Replace(".dll", "")
+        Else
+            Return 'Utan vald rad vore sökvägen nedan "\.zip", och DownloadUtility skulle radera hela enhetens rot
         End If
 
         Dim strSourceDir As String = strLocation.Replace(".dll", ".zip")
@@ -181,15 +183,18 @@ Public Class frmMainApp
             Dim oreg3 As Microsoft.Win32.RegistryKey
             oreg = Registry.LocalMachine.CreateSubKey("Software\Calvavio Fastighetssystem AB")
             oreg.SetValue("Status", "ok")
+            oreg.Close()
 
             Try
                 Dim objWebReq As System.Net.WebRequest
                 Dim objResp As System.Net.WebResponse
                 objWebReq = System.Net.WebRequest.Create("https://" & m_Url)
                 objResp = objWebReq.GetResponse
+                objResp.Close()
             Catch ex As Exception
                 oreg2 = Registry.LocalMachine.CreateSubKey("Software\Calvavio Fastighetssystem AB")
                 oreg2.SetValue("Status", "siteerror")
+                oreg2.Close()
             End Try
 
             Try
@@ -198,6 +203,7 @@ Public Class frmMainApp
             Catch ex As Exception
                 oreg3 = Registry.LocalMachine.CreateSubKey("Software\Calvavio Fastighetssystem AB")
                 oreg3.SetValue("Status", "dnserror")
+                oreg3.Close()
             End Try
             Me.Dispose()
 
@@ -220,6 +226,7 @@ Public Class frmMainApp
                     oreg.SetValue("Exception message", ex.Message)
                     oreg.SetValue("Exception source", ex.Source & "") 'Source kan vara Nothing, t.ex. under Mono när LoadFrom inte hittar filen
                     oreg.SetValue("Exception stack trace", ex.StackTrace)
+                    oreg.Close()
 
                     SupportSubs.SendToCalvavio(ex, System.Reflection.MethodBase.GetCurrentMethod(), "Fel uppstod i loadWithoutGUI, ")
                 Finally

@@ -42,13 +42,14 @@ Public Class ProxyDialogTests
 
     <Fact>
     Public Sub Saved_login_comes_back_in_the_proxy_of_a_new_dialog()
-        Const Password As String = "Lösen ord#1 åäöÅÄÖ ~§½"
-        Dim dialog As frmAskWebServiceProxy = Login("operatör", Password, "btnOK")
-        Assert.True(dialog.IsDisposed)
+        For Each strPassword As String In {"hemligt", "Lösen ord#1 åäöÅÄÖ ~§½"}
+            Dim dialog As frmAskWebServiceProxy = Login("operatör", strPassword, "btnOK")
+            Assert.True(dialog.IsDisposed)
 
-        Dim credentials As NetworkCredential = CType(New frmAskWebServiceProxy().Proxy.Credentials, NetworkCredential)
-        Assert.Equal("operatör", credentials.UserName)
-        Assert.Equal(Password, credentials.Password)
+            Dim credentials As NetworkCredential = CType(New frmAskWebServiceProxy().Proxy.Credentials, NetworkCredential)
+            Assert.Equal("operatör", credentials.UserName)
+            Assert.Equal(strPassword, credentials.Password)
+        Next
     End Sub
 
     <Fact>
