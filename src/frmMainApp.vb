@@ -76,17 +76,17 @@ Public Class frmMainApp
             'Constructor for new form should contain arguments.
             formType = formAssembly.GetType(strUtilityName & ".frmMainApp")
 
-            Dim objInstance As [Object]
-            Dim obj As [Object]() = New [Object](0) {}
+            Dim objInstance As Object
+            Dim obj As Object() = New Object(0) {}
             'Pass arguments to new form object.
             obj(0) = m_Args
             objInstance = Activator.CreateInstance(formType, obj)
 
-            Dim xyz As Form = _
+            Dim frmUtility As Form = _
             DirectCast(objInstance, Form)
 
-            xyz.Owner = Me
-            xyz.Show()
+            frmUtility.Owner = Me
+            frmUtility.Show()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -236,15 +236,15 @@ Public Class frmMainApp
                 ' Försöka att starta webServicen
                 Try
                     loadWithoutGUI(UtilService, m_Utility)
-                Catch exe1 As Exception
+                Catch ex1 As Exception
                     ' skickar ett mail till support
-                    SupportSubs.SendToCalvavio(exe1, System.Reflection.MethodBase.GetCurrentMethod(), "Fel uppstod i loadWithoutGUI, försöker igen om 5 minuter")
+                    SupportSubs.SendToCalvavio(ex1, System.Reflection.MethodBase.GetCurrentMethod(), "Fel uppstod i loadWithoutGUI, försöker igen om 5 minuter")
                     Try
                         ' Försöker legen två gången
                         loadWithoutGUI(UtilService, m_Utility)
-                    Catch exp2 As Exception
-                        SupportSubs.SendToCalvavio(exp2, System.Reflection.MethodBase.GetCurrentMethod(), "Fel uppstod även i andra försöket i loadWithoutGUI. Ger upp.")
-                        SupportSubs.sendMailToVasterasSupport(exe1)
+                    Catch ex2 As Exception
+                        SupportSubs.SendToCalvavio(ex2, System.Reflection.MethodBase.GetCurrentMethod(), "Fel uppstod även i andra försöket i loadWithoutGUI. Ger upp.")
+                        SupportSubs.sendMailToVasterasSupport(ex1)
                     End Try
                 Finally
                     Me.Dispose()
@@ -303,11 +303,11 @@ Public Class frmMainApp
         Dim formType As Type
         Dim strUtilityName As String
 
-        Dim m_AllUtilities As localhost.Utility() = UtilService.Utilities45
+        Dim AllUtilities As localhost.Utility() = UtilService.Utilities45
 
         ' Kontrollera vilken vi ska uppgradera. (Versionen är en hidden tag.
         ' Kanske bäst att stoppa in i lite informationstext?)
-        For Each Util In m_AllUtilities
+        For Each Util In AllUtilities
             If utilityName.ToUpper = Util.FileName.ToUpper Then
                 ' Om man kör med  ?q= /z:NAME so måste vi kolla så det är rätt version
                 ' och inte hämta för hög version
@@ -345,14 +345,14 @@ Public Class frmMainApp
                     End If
 
 
-                    Dim frmWebService As Form = _
+                    Dim frmUtility As Form = _
                     DirectCast(obj, Form)
 
-                    frmWebService.Owner = Me
-                    frmWebService.Show()
+                    frmUtility.Owner = Me
+                    frmUtility.Show()
 
                     'Skriv DialogResult som fuBar sätter beroende på Utlility
-                    If frmWebService.DialogResult = DialogResult.Abort Then
+                    If frmUtility.DialogResult = DialogResult.Abort Then
                         Me.Dispose()
                         Return
                     Else
