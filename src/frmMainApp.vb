@@ -33,7 +33,7 @@ Public Class frmMainApp
                 End Select
                 i += 1
             Next
-            m_Args = m_Args.TrimEnd(New Char() {}) 'Trimma eventuellt mellanslag till slut
+            m_Args = m_Args.TrimEnd() 'Trimma eventuellt mellanslag till slut
         End If
 
         'This call is required by the Windows Form Designer.
@@ -400,8 +400,7 @@ Public Class frmMainApp
             ' .NET 4.5 introduces a single ZipFile class to create and read zipped archives. 
             ' As another alternative,  use the System.IO.Compression.ZipFile.ExtractToDirectory(String, String) method 
             ' to extract the entire contents of a zipped archive to the file system.
-            Dim strCompressedFile As String = fileName
-            System.IO.Compression.ZipFile.ExtractToDirectory(strCompressedFile, strPath)
+            System.IO.Compression.ZipFile.ExtractToDirectory(fileName, strPath)
         Catch
         End Try
         Return strPath
